@@ -38,6 +38,7 @@ Public Class frm_login
     Private Sub frm_login_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The dialog is shown again after a restore, so no earlier input is kept.
         txtPassword.Text = ""
+        Me.ActiveControl = txtPassword
     End Sub
 
 End Class
