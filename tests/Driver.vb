@@ -65,7 +65,7 @@ Module Driver
         Login(sPwd)
     End Sub
 
-    ''' <summary>Queues Add New from the main window: one entry saved in the entry dialog, which then closes.</summary>
+    ''' <summary>Queues Add New from the main window: one password or note saved in the entry dialog, which then closes.</summary>
     Public Sub AddEntry(ByVal sTitle As String, Optional ByVal sPwd As String = "secret", Optional ByVal sGroup As String = "(Ungrouped)")
         Upon(Of frmMain)(Sub(f) f.btnAddNew.PerformClick())
         Upon(Of frm_PasswordCreate)(Sub(f)
@@ -78,6 +78,14 @@ Module Driver
                                         f.btnCreate.PerformClick()
                                         f.btnCancel.PerformClick()
                                     End Sub)
+    End Sub
+
+    ''' <summary>Queues a new password group added from the main window.</summary>
+    Public Sub AddGroup(ByVal sName As String)
+        Upon(Of frmMain)(Sub(f) f.btnGroup.PerformClick())
+        Upon(Of frm_group)(Sub(f) f.btnAdd.PerformClick())
+        Type(sName)
+        Upon(Of frm_group)(Sub(f) f.btnClose.PerformClick())
     End Sub
 
     ''' <summary>Queues the program's closing from its main window.</summary>

@@ -74,10 +74,7 @@ Public Class JobTests
     <Fact>
     Public Sub BrowsePasswordsByGroup()
         FirstRun()
-        Upon(Of frmMain)(Sub(f) f.btnGroup.PerformClick())
-        Upon(Of frm_group)(Sub(f) f.btnAdd.PerformClick())
-        Type("Work")
-        Upon(Of frm_group)(Sub(f) f.btnClose.PerformClick())
+        AddGroup("Work")
         AddEntry("Mail")
         AddEntry("Bank", "1234", "Work")
         Upon(Of frmMain)(Sub(f)
@@ -107,17 +104,11 @@ Public Class JobTests
                              ClickRow(f.ListView1, "Mail")
                              f.cboGroup.SelectedIndex = 1
                          End Sub)
-        Upon(Of frmMain)(Sub(f) f.btnAddNew.PerformClick())
-        Upon(Of frm_PasswordCreate)(Sub(f)
-                                        f.txtTitle.Text = "Recipe"
-                                        f.txtNote.Text = "flour"
-                                        f.btnCreate.PerformClick()
-                                        f.btnCancel.PerformClick()
-                                    End Sub)
+        AddEntry("Recipe")
         Upon(Of frmMain)(Sub(f)
                              Assert.Equal("Recipe", Titles(f))
                              ClickRow(f.ListView1, "Recipe")
-                             Assert.Equal("flour", f.txtNote.Text)
+                             Assert.Equal("note of Recipe", f.txtNote.Text)
                              Assert.False(f.btnUserNameCopy.Enabled Or f.btnPasswordCopy.Enabled Or f.btnPasswordShow.Enabled)
                              f.Close()
                          End Sub)
@@ -226,10 +217,7 @@ Public Class JobTests
         FirstRun()
         Upon(Of frmMain)(Sub(f) f.btnEdit.PerformClick())
         Answer("No record selected.")
-        Upon(Of frmMain)(Sub(f) f.btnGroup.PerformClick())
-        Upon(Of frm_group)(Sub(f) f.btnAdd.PerformClick())
-        Type("Work")
-        Upon(Of frm_group)(Sub(f) f.btnClose.PerformClick())
+        AddGroup("Work")
         AddEntry("Mail")
         Dim sUrl As String = Nothing
         Upon(Of frmMain)(Sub(f)
@@ -279,13 +267,8 @@ Public Class JobTests
         Upon(Of frmMain)(Sub(f)
                              Assert.Equal("", Titles(f))
                              f.cboGroup.SelectedIndex = 1
-                             f.btnAddNew.PerformClick()
                          End Sub)
-        Upon(Of frm_PasswordCreate)(Sub(f)
-                                        f.txtTitle.Text = "Recipe"
-                                        f.btnCreate.PerformClick()
-                                        f.btnCancel.PerformClick()
-                                    End Sub)
+        AddEntry("Recipe")
         Upon(Of frmMain)(Sub(f) f.DeleteAllNotesToolStripMenuItem.PerformClick())
         Answer("Are you sure?", "Yes")
         Upon(Of frmMain)(Sub(f)
