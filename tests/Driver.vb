@@ -94,17 +94,17 @@ Module Driver
     End Sub
 
     ''' <summary>
-    ''' Starts the program's main form as My.Application does (or runs body instead) while the
-    ''' queued steps are answered; fails when a step fails or waits for more than ten seconds.
+    ''' Starts the program's main form as My.Application does while the queued steps are
+    ''' answered; fails when a step fails or waits for more than ten seconds.
     ''' </summary>
-    Public Sub Run(Optional ByVal body As Action = Nothing)
+    Public Sub Run()
         Failure = Nothing
         LastStep = Now
         gIsCancelled = False ' as in a new process
         Using tmr As New Timer With {.Interval = 50}
             AddHandler tmr.Tick, AddressOf Tick
             tmr.Start()
-            If body Is Nothing Then Application.Run(Global.PasswordBook.My.MyProject.Forms.frmMain) Else body()
+            Application.Run(Global.PasswordBook.My.MyProject.Forms.frmMain)
         End Using
         ' The next start gets new dialogs, as a new process would; Mono fails to finalize open ones.
         With Global.PasswordBook.My.MyProject.Forms
