@@ -24,7 +24,7 @@ Module Driver
     ''' <summary>Answers the next message box with a button, checking that its text starts with sText.</summary>
     Public Sub Answer(ByVal sText As String, Optional ByVal sButton As String = "OK")
         Upon(Of Form)(Sub(f)
-                          Assert.StartsWith(sText, CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
+                          Assert.StartsWith(sText, BoxText(f))
                           Click(f, sButton)
                       End Sub, "MessageBoxForm")
     End Sub
@@ -52,10 +52,15 @@ Module Driver
                            End Sub)
     End Sub
 
-    ''' <summary>Queues the first run: data.pdb made from db.t under sPwd, then the login.</summary>
-    Public Sub FirstRun(Optional ByVal sPwd As String = "pw")
+    ''' <summary>Closes the program's connection and deletes data.pdb, so that the next start is a first run.</summary>
+    Public Sub RemoveDatabase()
         If gCon IsNot Nothing Then gCon.Close()
         File.Delete(DataPath)
+    End Sub
+
+    ''' <summary>Queues the first run: data.pdb made from db.t under sPwd, then the login.</summary>
+    Public Sub FirstRun(Optional ByVal sPwd As String = "pw")
+        RemoveDatabase()
         Upon(Of frm_Settings)(Sub(f)
                                   f.txtPasswordNew.Text = sPwd
                                   f.txtPasswordNew1.Text = sPwd
@@ -149,8 +154,14 @@ Module Driver
     End Sub
 
     Private Function Describe(ByVal f As Form) As String
+        Dim sText As String = BoxText(f)
+        Return f.GetType().Name & If(sText Is Nothing, "", " """ & sText & """")
+    End Function
+
+    ''' <summary>The text of a message box; Nothing for any other form.</summary>
+    Private Function BoxText(ByVal f As Form) As String
         Dim fld As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-        Return f.GetType().Name & If(fld Is Nothing, "", " """ & CStr(fld.GetValue(f)) & """")
+        Return If(fld Is Nothing, Nothing, CStr(fld.GetValue(f)))
     End Function
 
     Private Sub Abort(ByVal ex As Exception)

@@ -3,8 +3,7 @@ Public Class JobTests
 
     <Fact>
     Public Sub FirstRunCreatesTheDatabaseAndRefusesBadPasswords()
-        If gCon IsNot Nothing Then gCon.Close()
-        File.Delete(DataPath)
+        RemoveDatabase()
         Upon(Of frm_Settings)(Sub(f) f.btnOK.PerformClick())
         Answer("Please, enter password.")
         Upon(Of frm_Settings)(Sub(f)
@@ -31,8 +30,7 @@ Public Class JobTests
     <Fact>
     Public Sub FirstRunWithoutTemplateSaysMissingAndCloses()
         Dim sTemplate As String = Path.Combine(Application.StartupPath, "db.t")
-        If gCon IsNot Nothing Then gCon.Close()
-        File.Delete(DataPath)
+        RemoveDatabase()
         File.Move(sTemplate, sTemplate & ".away")
         Try
             Answer("Required file is missing.")
