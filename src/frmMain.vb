@@ -9,6 +9,15 @@ Public Class frmMain
     ''' </summary>
     Private Sub frmMain_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         Clipboard.Clear()
+        ' The dialogs are disposed while this window still owns them; Mono fails to finalize them after it.
+        With My.Forms
+            .frm_login = Nothing
+            .frm_Settings = Nothing
+            .frm_PasswordCreate = Nothing
+            .frm_group = Nothing
+            .AboutBox1 = Nothing
+            .Donation = Nothing
+        End With
     End Sub
 
     Private Sub frmMain_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load

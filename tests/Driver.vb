@@ -111,15 +111,6 @@ Module Driver
             tmr.Start()
             Application.Run(Global.PasswordBook.My.MyProject.Forms.frmMain)
         End Using
-        ' The next start gets new dialogs, as a new process would; Mono fails to finalize open ones.
-        With Global.PasswordBook.My.MyProject.Forms
-            .frm_login = Nothing
-            .frm_Settings = Nothing
-            .frm_PasswordCreate = Nothing
-            .frm_group = Nothing
-            .AboutBox1 = Nothing
-            .Donation = Nothing
-        End With
         Dim sLeft As String = String.Join(", ", Steps.Select(Function(s) s.Key))
         Steps.Clear()
         If Failure IsNot Nothing Then Throw New Exception("Step failed", Failure)
