@@ -10,6 +10,7 @@ Module Driver
     Private ReadOnly Steps As New Queue(Of KeyValuePair(Of String, Action(Of Form)))
     Private Failure As Exception
     Private LastStep As Date
+    Private LastTarget As Form
 
     Public ReadOnly Property DataPath As String
         Get
@@ -125,7 +126,8 @@ Module Driver
             If top IsNot Nothing Then top.Close()
             Return
         End If
-        If Steps.Count = 0 Then Return
+        ' A dialog that has closed but whose ShowDialog has not yet returned would run the next step inside it.
+        If Steps.Count = 0 OrElse (LastTarget IsNot Nothing AndAlso LastTarget.Modal AndAlso Not forms.Contains(LastTarget)) Then Return
         Dim target As Form = forms.LastOrDefault(Function(f) f.Visible AndAlso f.Enabled AndAlso f.GetType().Name = Steps.Peek().Key)
         If target Is Nothing Then
             If (Now - LastStep).TotalSeconds > 10 Then
@@ -135,6 +137,7 @@ Module Driver
         End If
         Dim act As Action(Of Form) = Steps.Dequeue().Value
         LastStep = Now
+        LastTarget = target
         target.BeginInvoke(New MethodInvoker(Sub()
                                                  Try
                                                      act(target)
