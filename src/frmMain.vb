@@ -499,12 +499,13 @@ errLbl:
                 "Do you want to continue?", "Restore Database", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then
                 Exit Sub
             End If
-            ' The open connection keeps the database file in use, so it is closed before the
-            ' delete. The restored file carries its own stored password and key, so the user must
-            ' log in again before anything is read.
+            ' The chosen file is read first, so one that cannot be read leaves the database and its
+            ' connection as they were. The open connection keeps the database file in use, so it
+            ' is closed before the file is overwritten. The restored file carries its own stored
+            ' password and key, so the user must log in again before anything is read.
+            Dim bytData() As Byte = File.ReadAllBytes(OpenFileDialog1.FileName)
             gCon.Close()
-            File.Delete(gsDBPath)
-            File.Copy(OpenFileDialog1.FileName, gsDBPath)
+            File.WriteAllBytes(gsDBPath, bytData)
 
             'Login
             gIsCancelled = False
