@@ -78,11 +78,12 @@ proc_err:
         cmd.CommandText = "SELECT MAX(id) AS MaxID FROM " & sTable
         rdRec = cmd.ExecuteReader()
         If rdRec.Read Then
-            If IsDBNull(rdRec("MaxID")) = True Then Return 0
-            Return rdRec("MaxID") + 1
+            If IsDBNull(rdRec("MaxID")) = True Then GetMaxID = 0 Else GetMaxID = rdRec("MaxID") + 1
         Else
-            Return 0
+            GetMaxID = 0
         End If
+        rdRec.Close()
+        Exit Function
 
 proc_err:
         LogErr("mdl_main", "GetMaxID", Err.Description, Err.Number)
@@ -101,11 +102,12 @@ proc_err:
         cmd.CommandText = "SELECT COUNT(" & sField & ") AS CountID FROM " & sTable & IIf(sWhere = "", "", " WHERE(" & sWhere & ")")
         rdRec = cmd.ExecuteReader()
         If rdRec.Read Then
-            If IsDBNull(rdRec("CountID")) = True Then Return 0
-            Return rdRec("CountID")
+            If IsDBNull(rdRec("CountID")) = True Then dbRecCount = 0 Else dbRecCount = rdRec("CountID")
         Else
-            Return 0
+            dbRecCount = 0
         End If
+        rdRec.Close()
+        Exit Function
 
 proc_err:
         LogErr("mdl_main", "dbRecCount", Err.Description, Err.Number)
