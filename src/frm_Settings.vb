@@ -32,6 +32,10 @@ Public Class frm_Settings
                 txtPasswordOld.Focus()
                 Exit Sub
             End If
+            If txtPasswordNew.Text = "" Then
+                MessageBox.Show("Please, enter password.", "Password", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Exit Sub
+            End If
             If txtPasswordNew.Text <> txtPasswordNew1.Text Then
                 MessageBox.Show("Password mismatch.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 txtPasswordNew1.Focus()
