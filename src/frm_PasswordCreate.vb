@@ -71,9 +71,9 @@ ErrorHandler:
         Else  ' Edit Password/Note
 
             If sGroup = "p" Then
-                Me.Text = "Password - Create"
+                Me.Text = "Password - Edit"
             ElseIf sGroup = "n" Then
-                Me.Text = "Note - Create"
+                Me.Text = "Note - Edit"
             End If
 
             btnCreate.Text = "&Update"
@@ -137,6 +137,7 @@ ErrorHandler:
 
         If rs.Read = False Then
             MessageBox.Show("No record found.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            rs.Close()
             Exit Sub
         End If
 
@@ -157,6 +158,7 @@ ErrorHandler:
         Exit Sub
 
 ErrorHandler:
+        If Not rs Is Nothing Then rs.Close()
         LogErr(Name, "LoadData", Err.Description, Err.Number)
     End Sub
 
