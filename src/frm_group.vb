@@ -17,7 +17,7 @@ Public Class frm_group
     End Sub
 
     Public Sub LoadGroup()
-        On Error GoTo L0
+        On Error GoTo proc_err
         ' cat_id is the combo index, so the item order in cboGroup must match the stored
         ' categories.
         Dim myReader As OleDbDataReader = DBQuery("SELECT * FROM tbl_group WHERE(cat_id=" & cboGroup.SelectedIndex & ")")
@@ -28,7 +28,7 @@ Public Class frm_group
         End While
         myReader.Close()
         Exit Sub
-L0:
+proc_err:
         LogErr(Me.Name, "LoadGroup", Err.Description, Err.Number)
     End Sub
 
@@ -37,22 +37,22 @@ L0:
     End Sub
 
     Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
-        On Error GoTo L0
+        On Error GoTo proc_err
         Dim sTmp As String = InputBox("Enter group name:", "Group")
         ' InputBox returns an empty string on Cancel, so Cancel and a blank name both add nothing.
         If sTmp = "" Then Exit Sub
         DBUpdate("INSERT INTO tbl_group([id], [cat_id], [group_name], [remarks]) VALUES(" & lngMaxID & ", " & cboGroup.SelectedIndex & ", '" & Crypto.Encrypt(sTmp, gsEncKey) & "', '" & Crypto.Encrypt("", gsEncKey) & "')")
-        ' Advanced only after the insert succeeds. An error jumps to L0 first.
+        ' Advanced only after the insert succeeds. An error jumps to proc_err first.
         lngMaxID += 1
         LoadGroup()
         gIsChanged = True
         Exit Sub
-L0:
+proc_err:
         LogErr(Me.Name, "btnAdd_Click", Err.Description, Err.Number)
     End Sub
 
     Private Sub btnEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEdit.Click
-        On Error GoTo L0
+        On Error GoTo proc_err
         If lstGroup.SelectedIndex < 0 Then Exit Sub
         Dim sTmp As String = InputBox("Enter group name:", "Group", lstGroup.SelectedItem.MyItemText)
         If sTmp = "" Then Exit Sub
@@ -60,12 +60,12 @@ L0:
         gIsChanged = True
         LoadGroup()
         Exit Sub
-L0:
+proc_err:
         LogErr(Me.Name, "btnEdit_Click", Err.Description, Err.Number)
     End Sub
 
     Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click
-        On Error GoTo L0
+        On Error GoTo proc_err
         If lstGroup.SelectedIndex < 0 Then Exit Sub
         If MessageBox.Show("Are you sure?", "Confirm!", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then Exit Sub
         Dim lngID As Integer = lstGroup.SelectedItem.MyItemID
@@ -85,7 +85,7 @@ L0:
         gIsChanged = True
         LoadGroup()
         Exit Sub
-L0:
+proc_err:
         LogErr(Me.Name, "btnDelete_Click", Err.Description, Err.Number)
     End Sub
 End Class
