@@ -26,7 +26,7 @@ Public Class frm_PasswordCreate
         rs = DBQuery("SELECT * FROM tbl_group WHERE(cat_id=" & iGroup & ")")
 
         Do While rs.Read
-            cboSubGroup.Items.Add(New MyItem(Crypto.Decrypt(rs("group_name"), gsEncKey), CInt(rs("id"))))
+            cboSubGroup.Items.Add(New MyItem(Crypto.Decrypt(rs("group_name"), gsEncKey), rs("id")))
         Loop
         rs.Close()
 

@@ -82,7 +82,7 @@ proc_err:
             rdData = DBQuery("SELECT * FROM tbl_admin WHERE(id=0)")
             rdData.Read()
             ' Row id=0 holds the admin record; btnOK_Click rewrites this same row.
-            sOldPassword = Crypto.Decrypt(CStr(rdData("password")), gsEncKey)
+            sOldPassword = Crypto.Decrypt(rdData("password"), gsEncKey)
             rdData.Close()
 
 

@@ -24,7 +24,7 @@ Public Class frm_group
         lstGroup.Items.Clear()
         While myReader.Read()
             ' lstGroup is Sorted, so items appear by name, not by id.
-            lstGroup.Items.Add(New MyItem(Crypto.Decrypt(myReader("group_name"), gsEncKey), CInt(myReader("id"))))
+            lstGroup.Items.Add(New MyItem(Crypto.Decrypt(myReader("group_name"), gsEncKey), myReader("id")))
         End While
         myReader.Close()
         Exit Sub
