@@ -31,7 +31,6 @@ proc_err:
     Public Function DBQuery(ByVal sCommand As String) As OleDb.OleDbDataReader
         On Error GoTo proc_err
 
-        Dim rdPwd As OleDb.OleDbDataReader
         Dim conCmd As OleDb.OleDbCommand
 
         conCmd = New OleDb.OleDbCommand()
@@ -40,9 +39,7 @@ proc_err:
         conCmd.CommandText = sCommand
         ' The reader stays open on the shared connection and the caller must Close it. After an
         ' error the function returns Nothing.
-        rdPwd = conCmd.ExecuteReader()
-
-        Return rdPwd
+        Return conCmd.ExecuteReader()
 
 proc_err:
         LogErr("mdl_main", "DBQuery", Err.Description, Err.Number)
